@@ -144,7 +144,7 @@ Partial Class EditForm
         Me.Controls.Add(Me.TextRichTextBox)
         Me.Controls.Add(Me.ToolStrip1)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
-        Me.IsMdiContainer = True
+        Me.IsMdiContainer = False
         Me.Name = "EditForm"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Text = "HTML Live Update"
