@@ -12,9 +12,8 @@ Public Class ContextMenuForm
         ' 2 = 10.
         Dim NewPosition As Integer = CInt((TagToInsert.Length - 2) / 2) + InsertPoint - EditForm.AutoCompleteLength
 
-        ' A negative length selects the typed characters before the cursor, so the tag replaces
-        ' them.
-        EditForm.TextRichTextBox.Select(EditForm.TextRichTextBox.SelectionStart, -1 * EditForm.AutoCompleteLength)
+        ' Selects the typed characters before the cursor, so the tag replaces them.
+        EditForm.TextRichTextBox.Select(EditForm.TextRichTextBox.SelectionStart - EditForm.AutoCompleteLength, EditForm.AutoCompleteLength)
         EditForm.AutoCompleteLength = 0
 
         EditForm.TextRichTextBox.SelectedText = String.Empty
@@ -38,6 +37,8 @@ Public Class ContextMenuForm
             EditForm.TextRichTextBox.Focus()
         ElseIf e.KeyCode = Keys.Escape Then
             EditForm.AutoCompleteOn = False
+            EditForm.AutoCompleteCharList = String.Empty
+            EditForm.AutoCompleteLength = 0
             EditForm.Activate()
             EditForm.TextRichTextBox.Focus()
             Me.Close()

@@ -179,12 +179,12 @@ Public Class EditForm
 
     Private Sub TextRichTextBox_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextRichTextBox.KeyDown
         If AutoCompleteOn = True Then
-            ' Moves focus to the suggestion list and resends Down so the same key press selects an
-            ' item there. Handled stops the caret from also moving in the editor.
+            ' Moves focus to the suggestion list and selects its first item, so the same key press
+            ' selects an item there. Handled stops the caret from also moving in the editor.
             If e.KeyCode = Keys.Down Then
                 ContextMenuForm.Activate()
                 ContextMenuForm.TagListBox.Focus()
-                System.Windows.Forms.SendKeys.Send("{DOWN}")
+                If ContextMenuForm.TagListBox.Items.Count > 0 Then ContextMenuForm.TagListBox.SelectedIndex = 0
                 e.Handled = True
             End If
         Else
@@ -232,8 +232,9 @@ Public Class EditForm
                     Try
                         ' When the prefix is already empty, Length - 1 is -1 and Substring throws,
                         ' so backspacing past the '<' lands in the Catch below, which ends
-                        ' autocomplete and closes the list.
+                        ' autocomplete and closes the list. Otherwise the count shrinks with the prefix.
                         AutoCompleteCharList = AutoCompleteCharList.Substring(0, AutoCompleteCharList.Length - 1)
+                        AutoCompleteLength -= 1
                         FilterPartialTagList(AutoCompleteCharList)
                         PopulateContextForm()
                     Catch ex As Exception
