@@ -5,7 +5,7 @@ Public Class EditorTests
     Public Sub OpenShowsThePageInTheEditorBesideThePreview()
         Dim editor As EditForm = OpenPage("<p>" & vbLf & "Hi</p>")
         Assert.Equal("<p>" & vbCrLf & "Hi</p>" & vbCrLf, editor.TextRichTextBox.Text)
-        Assert.Equal("HTML Live Update - [" & IO.Path.Combine(Folder, "page.html") & "]", editor.Text)
+        Assert.Equal("HTML Live Update - [" & Page & "]", editor.Text)
         Assert.Equal(New Size(Screen.PrimaryScreen.Bounds.Width \ 2, Screen.PrimaryScreen.Bounds.Height - 40), editor.Size)
         Assert.True(My.Forms.HTMLPageForm.Visible)
         Assert.Empty(Application.OpenForms.OfType(Of StartupForm))
@@ -37,9 +37,9 @@ Public Class EditorTests
     Public Sub EachKeyRewritesTheFileFromTheEditorsLines()
         OpenPage("<p>" & vbLf)
         Type("H")
-        Assert.Equal({"H<p>", ""}, IO.File.ReadAllLines(IO.Path.Combine(Folder, "page.html")))
+        Assert.Equal({"H<p>", ""}, IO.File.ReadAllLines(Page))
         Type("i")
-        Assert.Equal({"Hi<p>", ""}, IO.File.ReadAllLines(IO.Path.Combine(Folder, "page.html")))
+        Assert.Equal({"Hi<p>", ""}, IO.File.ReadAllLines(Page))
     End Sub
 
     <Fact>

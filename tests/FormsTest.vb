@@ -6,6 +6,7 @@ Public MustInherit Class FormsTest
     Implements IDisposable
 
     Protected ReadOnly Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
+    Protected ReadOnly Page As String = IO.Path.Combine(Folder, "page.html")
 
     Public Sub New()
         IO.Directory.CreateDirectory(Folder)
@@ -62,7 +63,7 @@ Public MustInherit Class FormsTest
     End Function
 
     Protected Function OpenPage(ByVal text As String) As EditForm
-        IO.File.WriteAllText(IO.Path.Combine(Folder, "page.html"), text)
+        IO.File.WriteAllText(Page, text)
         My.Forms.StartupForm.Show()
         Pick(My.Forms.StartupForm.OpenButton, "page.html")
         Return Focused(My.Forms.EditForm)

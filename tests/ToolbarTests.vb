@@ -23,14 +23,13 @@ Public Class ToolbarTests
     <Fact>
     Public Sub DeleteNoKeepsThePageAndYesDeletesIt()
         Dim editor As EditForm = OpenPage("<p>")
-        Dim path As String = IO.Path.Combine(Folder, "page.html")
         Reply(False)
         editor.DeleteToolStripLabel.PerformClick()
-        Assert.True(IO.File.Exists(path))
+        Assert.True(IO.File.Exists(Page))
         Assert.True(editor.Visible)
         Reply(True)
         editor.DeleteToolStripLabel.PerformClick()
-        Assert.False(IO.File.Exists(path))
+        Assert.False(IO.File.Exists(Page))
         AssertBackAtTheStartWindow()
     End Sub
 
