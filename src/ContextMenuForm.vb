@@ -26,7 +26,8 @@ Public Class ContextMenuForm
     End Sub
 
     Private Sub TagListBox_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TagListBox.DoubleClick
-        UserSelectedTag()
+        ' A double-click below the items comes with no item selected, and then nothing is inserted.
+        If Me.TagListBox.SelectedItem IsNot Nothing Then UserSelectedTag()
     End Sub
 
     Private Sub TagListBox_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TagListBox.KeyDown

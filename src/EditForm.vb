@@ -197,8 +197,10 @@ Public Class EditForm
     End Sub
     Private Sub TextRichTextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextRichTextBox.KeyPress
         If e.KeyChar = "<" Then
+            ' A new '<' starts a new prefix, even when the last tag was left open.
             AutoCompleteOn = True
-            AutoCompleteLength += 1
+            AutoCompleteLength = 1
+            AutoCompleteCharList = String.Empty
 
         ElseIf e.KeyChar = ">" Then
             ' '>' ends the tag, so the prefix and count are reset and the list is closed.
@@ -213,9 +215,9 @@ Public Class EditForm
 
         Else
             If AutoCompleteOn = True Then
-                ' Only letters and digits extend the prefix. Other keys leave the prefix and the
-                ' list as they are.
-                If Char.IsLetterOrDigit(e.KeyChar) = True Then
+                ' Only letters, digits and '!' (for "<!-- -->" and "<!doctype>") extend the prefix.
+                ' Other keys leave the prefix and the list as they are.
+                If Char.IsLetterOrDigit(e.KeyChar) = True Or e.KeyChar = "!" Then
 
 
                     AutoCompleteLength += 1
@@ -333,10 +335,9 @@ Public Class EditForm
             If Loading = False Then
                 ' Every change rewrites the whole file and reloads the preview from it. Any
                 ' failure only shows the generic dialog, and the text stays in the box.
+                ' The lines are joined, not each ended, so the box's empty last line adds no blank line.
                 Dim sw As New System.IO.StreamWriter(HTMLFileName)
-                For Each l As String In TextRichTextBox.Lines
-                    sw.WriteLine(l)
-                Next
+                sw.Write(String.Join(sw.NewLine, TextRichTextBox.Lines))
                 sw.Close()
                 HTMLPageForm.HTMLWebBrowser.Navigate(New System.Uri(HTMLFileName))
                 Me.Activate()

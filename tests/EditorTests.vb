@@ -29,7 +29,7 @@ Public Class EditorTests
         Assert.StartsWith("<html>" & vbCrLf & "<head>" & vbCrLf & vbTab & "<title> </title>", editor.TextRichTextBox.Text)
         Assert.False(IO.File.Exists(path))
         Type("x")
-        Assert.Equal(editor.TextRichTextBox.Lines, IO.File.ReadAllLines(path))
+        Assert.Equal(String.Join(Environment.NewLine, editor.TextRichTextBox.Lines), IO.File.ReadAllText(path))
         Assert.Equal("x<html>", IO.File.ReadAllLines(path)(0))
     End Sub
 
@@ -37,9 +37,9 @@ Public Class EditorTests
     Public Sub EachKeyRewritesTheFileFromTheEditorsLines()
         OpenPage("<p>" & vbLf)
         Type("H")
-        Assert.Equal({"H<p>", ""}, IO.File.ReadAllLines(Page))
+        Assert.Equal({"H<p>"}, IO.File.ReadAllLines(Page))
         Type("i")
-        Assert.Equal({"Hi<p>", ""}, IO.File.ReadAllLines(Page))
+        Assert.Equal({"Hi<p>"}, IO.File.ReadAllLines(Page))
     End Sub
 
     <Fact>

@@ -10,6 +10,7 @@ Public Class TagTests
         Dim editor As EditForm = OpenPage("")
         Type("<h")
         Assert.Equal({"<h1> </h1>", "<h2> </h2>", "<h3> </h3>", "<h4> </h4>", "<h5> </h5>", "<h6> </h6>", "<head> </head>", "<hr  />", "<html> </html>"}, Suggestions())
+        Raise(My.Forms.ContextMenuForm.TagListBox, "OnDoubleClick", EventArgs.Empty)
         Type("tx")
         Assert.Empty(Suggestions())
         Type("{DOWN}")
@@ -75,6 +76,7 @@ Public Class TagTests
         Pump()
         Assert.Equal(Color.Lime, editor.TagListToolstripLabel.ForeColor)
         Dim list As TagListForm = Application.OpenForms.OfType(Of TagListForm).Single()
+        Raise(list.TagListBox, "OnDoubleClick", EventArgs.Empty)
         list.TagListBox.SelectedItem = "<div> </div>"
         Raise(list.TagListBox, "OnDoubleClick", EventArgs.Empty)
         Assert.Equal("<div> </div>b" & vbCrLf, editor.TextRichTextBox.Text)
