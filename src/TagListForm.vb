@@ -1,6 +1,6 @@
 Public Class TagListForm
 
-    Private Sub ListBox1_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TagListBox.DoubleClick
+    Private Sub TagListBox_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TagListBox.DoubleClick
         If TagListBox.SelectedItem Is Nothing Then Exit Sub ' nothing to insert until an item is selected
 
         ' Captured before the replacement, because the cursor offset is measured from here.
