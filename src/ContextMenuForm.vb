@@ -31,7 +31,6 @@ Public Class ContextMenuForm
     End Sub
 
     Private Sub TagListBox_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TagListBox.KeyDown
-        Dim Ex As Exception
         ' Up from the first item returns focus to the editor but leaves the list open.
         If e.KeyCode = Keys.Up And Me.TagListBox.SelectedIndex = 0 Then
             EditForm.Activate()
@@ -46,7 +45,7 @@ Public Class ContextMenuForm
         ElseIf e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Space Or e.KeyCode = Keys.Tab Then
             Try
                 UserSelectedTag()
-            Catch Ex 'user might press space before any focused item
+            Catch 'user might press space before any focused item
             End Try
         End If
     End Sub
